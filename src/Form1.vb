@@ -365,7 +365,7 @@ Public Class Form1
             If st = now.resumedflt Then
                 .Value = i_1st
             Else
-                .Value = ini.GetI("mask", "sample", i_1st)
+                .Value = ini.GetI("mask", "sampling", i_1st)
             End If
         End With
         ' opcy(0) leaves the value unchanged but applies the loaded opacity to the mask and sets
