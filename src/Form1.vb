@@ -913,6 +913,11 @@ Public Class Form1
 #End Region
 
 #Region "   mouseclicknd"
+    ' mXY is minus the point where the pointer grabbed the window, so Form1_MouseMove keeps that
+    ' point under the pointer while the window is dragged.
+    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        mXY = New Point(-e.X, -e.Y)
+    End Sub
     Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         If e.Button And Windows.Forms.MouseButtons.Left Then
             Me.SetDesktopLocation(Me.Left + mXY.X + e.X, Me.Top + mXY.Y + e.Y)
