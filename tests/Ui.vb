@@ -1,3 +1,6 @@
+' The tests share the program's one set of forms, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Test helper: one UI thread on which the program's forms live, through its default instances
 ''' (My.Forms), as on the program's own thread. Start gives each test a new start of the panel.
@@ -27,6 +30,16 @@ Friend Module Ui
                 Return True
             End Function)
     End Sub
+
+    ' Whether cond comes true on the UI thread within the seconds given, while its timers run.
+    Function Until(ByVal cond As Func(Of Boolean), Optional ByVal seconds As Integer = 10) As Boolean
+        Dim t = Date.Now.AddSeconds(seconds)
+        Do Until Run(cond)
+            If Date.Now > t Then Return False
+            Threading.Thread.Sleep(50)
+        Loop
+        Return True
+    End Function
 
     ' Only on the UI thread, inside Run: My.Forms keeps one set of forms a thread.
     ReadOnly Property Forms As 眩しカッター.My.MyProject.MyForms
