@@ -14,8 +14,8 @@ Module ini
         Return New List(Of String)(System.IO.File.ReadAllLines(filename, System.Text.Encoding.UTF8))
     End Function
 
-    ' Returns the index of the key's line inside [section], or -1. sect_end is where the section
-    ' ends (the next section or the end of the file), or -1 when the section is missing.
+    ' Returns the index of the key's line inside [section], or -1. sect_end is the line after the
+    ' section's last entry, or -1 when the section is missing.
     Private Function find(ByVal l_ As List(Of String), ByVal section As String, ByVal key As String, ByRef sect_end As Integer) As Integer
         Dim in_ As Boolean = False, i_ As Integer, s_ As String
         sect_end = -1
