@@ -641,6 +641,8 @@ Public Class Form1
             msk = True
             mask.Show()
             Me.TopMost = True
+            ' On Mono, TopMost again does not raise the panel above the mask just shown.
+            Me.BringToFront()
             Me.Text = NumericUpDownopc.Value & "%:" & title
             Me.Labelmsk.Text = "ON中"
             Labelmsk.BackColor = Color.LawnGreen

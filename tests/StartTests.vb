@@ -48,4 +48,18 @@ Public Class StartTests
             Assert.Equal("11", s("nose/code"))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub MaskOffAndOnAgain_LeavesThePanelAboveTheMask()
+        Using p As New RealProgram
+            p.Start()
+            p.Click("オフにする")
+            p.Click("オンにする")
+            p.WaitWindow("オフにする")
+            p.Click("すこし暗く")
+            p.Click("閉じる")
+            Assert.Equal(0, p.WaitExit())
+            Assert.Equal("35", p.Saved()("mask/opacity"))
+        End Using
+    End Sub
 End Class
