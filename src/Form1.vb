@@ -210,7 +210,7 @@ Public Class Form1
         AddHandler Me.btnmin.Click, AddressOf btnminclick
         Me.btncls.TabIndex = tbo
         tbo += 1
-        Me.btncls.TabIndex = tbo
+        Me.btnmin.TabIndex = tbo
         tbo += 1
 
         ' -999 marks a missing entry, which is taken as the first start. fsize then centres the
