@@ -1173,14 +1173,14 @@ Public Class Form1
             End If
         End With
     End Sub
-    Private Sub Buttonautominon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonoskon.Click
+    Private Sub Buttonoskon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonoskon.Click
         osk = True
         Buttonoskon.Text = "●使う"
         Buttonoskoff.Text = "○使わない"
         ' Cleared so that switching osk on does not make the pointer jump on the next tick.
         oskrq = False
     End Sub
-    Private Sub Buttonautominoff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonoskoff.Click
+    Private Sub Buttonoskoff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonoskoff.Click
         osk = False
         Buttonoskon.Text = "○使う"
         Buttonoskoff.Text = "●使わない"
