@@ -262,7 +262,6 @@ Public Class Form1
     Sub init()
         Dim i_1st As Integer, i_ As Integer, siz_ As System.Drawing.Size
         Dim bkclr As Color, frclr As Color, mtc As Color
-        Dim s_clr As String
 
         'var1
         With NumericUpDownmax
@@ -280,7 +279,7 @@ Public Class Form1
         End With
         With NumericUpDownopc
             .Value = 30
-            i_ = Convert.ToInt32(NumericUpDownmax.Value)
+            i_ = NumericUpDownmax.Value
             ' The opacity ceiling follows NumericUpDownmax, which itself stops at 90.
             If i_ > 90 Then
                 .Maximum = 90
@@ -500,8 +499,7 @@ Public Class Form1
                 End With
             Else
                 Me.clr = False
-                s_clr = BackColor.ToArgb
-                RichTextBoxAbt.BackColor = Color.FromArgb(s_clr)
+                RichTextBoxAbt.BackColor = Color.FromArgb(BackColor.ToArgb)
             End If
             ' Captured once at startup and used to reset highlighted labels to their normal text
             ' colour.
@@ -606,7 +604,7 @@ Public Class Form1
         Dim i_mas As Short, i_min As Short, i_opc As Short
         i_mas = Me.NumericUpDownopc.Maximum
         i_min = 0
-        i_opc = Convert.ToInt16(Me.NumericUpDownopc.Value)
+        i_opc = Me.NumericUpDownopc.Value
         If (i_opc + how_many) >= i_mas Then
             Me.NumericUpDownopc.Value = i_mas
             Me.Buttondark.Enabled = False
@@ -677,10 +675,10 @@ Public Class Form1
 
     Private Sub NumericUpDownopc_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownopc.ValueChanged
         mask.Opacity = NumericUpDownopc.Value / 100
-        amc = Convert.ToInt16(NumericUpDownautomin.Value)
+        amc = NumericUpDownautomin.Value
     End Sub
     Private Sub Buttondarker_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttondarker.Click
-        opcy(Convert.ToInt16(Me.NumericUpDowndltb2.Value))
+        opcy(Me.NumericUpDowndltb2.Value)
         amc = NumericUpDownautomin.Value
         Me.lastbtn = btn.drkr
         ' If this step hit the ceiling, the button is now disabled. Focus then moves to the
@@ -701,7 +699,7 @@ Public Class Form1
         End If
     End Sub
     Private Sub Buttondark_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttondark.Click
-        opcy(Convert.ToInt16(Me.NumericUpDowndltb1.Value))
+        opcy(Me.NumericUpDowndltb1.Value)
         amc = NumericUpDownautomin.Value
         Me.lastbtn = btn.drk
         If Buttondark.Enabled = False Then
@@ -718,7 +716,7 @@ Public Class Form1
         End If
     End Sub
     Private Sub Buttonbrite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonbrite.Click
-        opcy(Convert.ToInt16(-Me.NumericUpDowndltb1.Value))
+        opcy(-Me.NumericUpDowndltb1.Value)
         amc = NumericUpDownautomin.Value
         Me.lastbtn = btn.brt
         If Buttonbrite.Enabled = False Then
@@ -735,7 +733,7 @@ Public Class Form1
         End If
     End Sub
     Private Sub Buttonbriter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonbriter.Click
-        opcy(Convert.ToInt16(-Me.NumericUpDowndltb2.Value))
+        opcy(-Me.NumericUpDowndltb2.Value)
         amc = NumericUpDownautomin.Value
         Me.lastbtn = btn.brtr
         If Buttonbriter.Enabled = False Then
